@@ -1,0 +1,10 @@
+Public Class Form9
+
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        Me.Close()
+    End Sub
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        My.Computer.FileSystem.WriteAllText(FileIO.SpecialDirectories.ProgramFiles & "\Math Help with fast facts\" & Form1.TextBox3.Text.Substring(10), TextBox1.Text, False)
+    End Sub
+End Class
