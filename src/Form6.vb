@@ -1,6 +1,9 @@
 Public Class Form6
 
     Private Sub Form6_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' Mono maps a form only after Load unless Visible really changes, so the console is
+        ' hidden first to show it before Form1 opens.
+        Me.Visible = False
         Me.Visible = True
         Me.Label1.Text = String.Format(Me.Label1.Text, My.Application.Info.Version.Major, My.Application.Info.Version.Minor)
         writeline("Set version. Downloading file from verify-host.example.")
