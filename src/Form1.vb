@@ -109,6 +109,9 @@ Public Class Form1
 
             Form8.ShowDialog()
         Else
+            ' Mono ignores Close on a form that a modal window has disabled, as the console is
+            ' while this form is open with ShowDialog.
+            Form6.Enabled = True
             Form6.Close()
         End If
     End Sub

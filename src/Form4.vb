@@ -18,7 +18,8 @@ Public Class Form4
         Next
         secondsLeft = Form1.Textbox2.Value * 60
         If facts.Count = 0 Then
-            EndTest()
+            ' Ended once the dialog runs, since this form is disposed when it closes.
+            BeginInvoke(New MethodInvoker(AddressOf EndTest))
             Exit Sub
         End If
         Label1.Text = facts(0) & " ="
