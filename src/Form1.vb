@@ -92,6 +92,8 @@ Public Class Form1
         blockedChars(33) = "*"
         blockedChars(34) = "("
         blockedChars(35) = ")"
+        ' Mono raises Click on the time box's inner text box, not on the box itself.
+        AddHandler Textbox2.Controls(1).Click, AddressOf Textbox2_Click
     End Sub
     Private Sub Form1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.TextChanged
 

@@ -52,6 +52,13 @@ Module Helpers
     End Function
 
     ''' <summary>
+    ''' Raises Click on a control as a mouse click on it does.
+    ''' </summary>
+    Sub Click(ByVal target As Control)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>
     ''' Closes the open message box and returns its text, or Nothing when none is open.
     ''' </summary>
     Function CloseMessageBox() As String

@@ -71,7 +71,7 @@ Public Class JobTests
         Dim results As New List(Of String)
         Steps(Sub()
                   Dim test As Form4 = MyProject.Forms.Form4
-                  Assert.Equal("10 + 5 =", test.Label1.Text)
+                  results.Add(test.Label1.Text)
                   For Each answer As String In {"15", "", "1", "1", "12"}
                       test.TextBox1.Text = answer
                       test.Button1.PerformClick()
@@ -84,8 +84,8 @@ Public Class JobTests
         main.Button1.PerformClick()
         Assert.True(Form4.fsfc)
         main.Button5.PerformClick()
-        Assert.Equal({"3", "1", "4"}, results.Take(3))
-        Assert.StartsWith("0 min ", results(3))
+        Assert.Equal({"10 + 5 =", "3", "1", "4"}, results.Take(4))
+        Assert.StartsWith("0 min ", results(4))
     End Sub
 
     <Fact>
@@ -187,17 +187,18 @@ Public Class JobTests
         Assert.Contains(">Unexpected close detected!! Restarting Main...." & vbNewLine, MyProject.Forms.Form6.Label1.Text)
 
         ' Closed with the flag set, the console stays and its timer opens the main window again;
-        ' closed with it clear, the console closes too.
+        ' a click on the time box clears it, and closed then, the console closes too.
         Dispose()
         Serve("10")
         Dim prompt As Form6 = MyProject.Forms.Form6
-        Dim reopened As Boolean
+        Dim reopened, cleared As Boolean
         Steps(Sub()
                   Form4.fsfc = True
                   MyProject.Forms.Form1.Close()
               End Sub, Sub()
                            reopened = MyProject.Forms.Form1.Visible AndAlso Not prompt.IsDisposed
-                           Form4.fsfc = False
+                           Click(MyProject.Forms.Form1.Textbox2.Controls(1))
+                           cleared = Not Form4.fsfc
                            MyProject.Forms.Form1.Close()
                        End Sub)
         prompt.Show()
@@ -206,6 +207,7 @@ Public Class JobTests
             Application.DoEvents()
         End While
         Assert.True(reopened)
+        Assert.True(cleared)
         Assert.True(prompt.IsDisposed)
     End Sub
 End Class
