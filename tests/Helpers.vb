@@ -12,7 +12,7 @@ Module Helpers
     ''' </summary>
     Sub Serve(ByVal version As String)
         If hostFolder Is Nothing Then
-            hostFolder = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), "mhwff-host-" & Guid.NewGuid().ToString())).FullName
+            hostFolder = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), "mhwff-update-host")).FullName
             Dim free As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
             free.Start()
             Dim port As Integer = CType(free.LocalEndpoint, Net.IPEndPoint).Port
