@@ -1,7 +1,8 @@
 Imports Math_Help_with_fast_facts.My
 
 ''' <summary>
-''' Drives the program's modal windows from inside their own message loops, so no test waits on one.
+''' Serves the update file, opens the main window and drives the program's modal windows from
+''' inside their own message loops, so no test waits on one.
 ''' </summary>
 Module Helpers
     Private hostFolder As String
@@ -59,16 +60,15 @@ Module Helpers
     End Sub
 
     ''' <summary>
-    ''' Closes the open message box and returns its text, or Nothing when none is open.
+    ''' Closes the open message box, and tells whether one was open.
     ''' </summary>
-    Function CloseMessageBox() As String
+    Function CloseMessageBox() As Boolean
         For Each f As Form In Application.OpenForms
             If f.GetType().Name = "MessageBoxForm" Then
-                Dim text As String = String.Join(" ", f.Controls.Cast(Of Control).Select(Function(c) c.Text))
                 f.Close()
-                Return text
+                Return True
             End If
         Next
-        Return Nothing
+        Return False
     End Function
 End Module

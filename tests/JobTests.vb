@@ -18,7 +18,7 @@ Public Class JobTests
         For Each served As String In {"11", "10"}
             Serve(served)
             Dim prompt As Form6 = Nothing
-            Dim notice As String = Nothing
+            Dim notice As Boolean
             Steps(Sub()
                       prompt = MyProject.Forms.Form6
                       notice = CloseMessageBox()
@@ -28,10 +28,10 @@ Public Class JobTests
             Assert.Contains(">Set version. Downloading file from verify-host.example." & vbNewLine & ">Downloaded." & vbNewLine, prompt.Label1.Text)
             If served = "11" Then
                 Assert.Contains(">update found!  update from 1.0 to 11" & vbNewLine, prompt.Label1.Text)
-                Assert.NotNull(notice)
+                Assert.True(notice)
             Else
                 Assert.DoesNotContain("update found!", prompt.Label1.Text)
-                Assert.Null(notice)
+                Assert.False(notice)
             End If
             Assert.False(IO.File.Exists(MyProject.Application.Info.DirectoryPath & "/verifiy.txt"))
             Assert.True(prompt.IsDisposed)
