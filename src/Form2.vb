@@ -14,7 +14,4 @@ Public Class Form2
         Me.Close()
     End Sub
 
-    Private Sub ListBox1_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBox1.DoubleClick
-        Button1.PerformClick()
-    End Sub
 End Class
