@@ -13,5 +13,4 @@ Public Class Form2
         Form1.TextBox1.Text = Replace(presets(ListBox1.SelectedIndex), ",", vbNewLine)
         Me.Close()
     End Sub
-
 End Class
