@@ -7,8 +7,12 @@ Public Class Form6
         Me.Visible = True
         Me.Label1.Text = String.Format(Me.Label1.Text, My.Application.Info.Version.Major, My.Application.Info.Version.Minor)
         writeline("Set version. Downloading file from verify-host.example.")
-        My.Computer.Network.DownloadFile("http://www.verify-host.example/verifiy.txt", My.Application.Info.DirectoryPath & "\verifiy.txt")
-        writeline("Downloaded.")
+        Try
+            My.Computer.Network.DownloadFile("http://www.verify-host.example/verifiy.txt", My.Application.Info.DirectoryPath & "\verifiy.txt", "", "", False, 100000, True)
+            writeline("Downloaded.")
+        Catch ex As Exception
+            writeline(ex.Message)
+        End Try
         Form1.ShowDialog()
     End Sub
 
@@ -25,10 +29,12 @@ Public Class Form6
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         If Me.Focus Then
             Try
-                My.Computer.Network.DownloadFile("http://www.verify-host.example/verifiy.txt", My.Application.Info.DirectoryPath & "\verifiy.txt")
+                My.Computer.Network.DownloadFile("http://www.verify-host.example/verifiy.txt", My.Application.Info.DirectoryPath & "\verifiy.txt", "", "", False, 100000, True)
             Catch ex As Exception
                 If ex.Message = "The remote name could not be resolved: 'www.verify-host.example'" Then
                     Exit Try
+                Else
+                    writeline(ex.Message)
                 End If
             End Try
             Form1.Close()

@@ -8,8 +8,8 @@ Module Helpers
     Private hostFolder As String
 
     ''' <summary>
-    ''' Makes the update-host stand-in serve this version, starting it on the first call and
-    ''' pointing the program's web requests at it as their proxy.
+    ''' Makes the update-host stand-in serve this version (no file for Nothing), starting it on
+    ''' the first call and pointing the program's web requests at it as their proxy.
     ''' </summary>
     Sub Serve(ByVal version As String)
         If hostFolder Is Nothing Then
@@ -23,7 +23,8 @@ Module Helpers
             Environment.SetEnvironmentVariable("http_proxy", "http://127.0.0.1:" & port)
             Threading.Thread.Sleep(300)
         End If
-        IO.File.WriteAllText(IO.Path.Combine(hostFolder, "verifiy.txt"), version)
+        Dim file As String = IO.Path.Combine(hostFolder, "verifiy.txt")
+        If version Is Nothing Then IO.File.Delete(file) Else IO.File.WriteAllText(file, version)
     End Sub
 
     ''' <summary>

@@ -23,6 +23,8 @@ Public Class JobTests
                       prompt = MyProject.Forms.Form6
                       notice = CloseMessageBox()
                   End Sub, Sub() MyProject.Forms.Form1.Close())
+            ' A file left from the last run is replaced.
+            IO.File.WriteAllText(MyProject.Application.Info.DirectoryPath & "/verifiy.txt", "9")
             Call New MyApplication().Run(New String() {})
             Assert.StartsWith("mhwff command prompt version 1.0" & vbNewLine, prompt.Label1.Text)
             Assert.Contains(">Set version. Downloading file from verify-host.example." & vbNewLine & ">Downloaded." & vbNewLine, prompt.Label1.Text)
@@ -37,6 +39,19 @@ Public Class JobTests
             Assert.True(prompt.IsDisposed)
             Dispose()
         Next
+
+        ' A failed download is told on the console, and the main window opens all the same.
+        Serve(Nothing)
+        Dim opened As Boolean
+        Steps(Sub()
+                  opened = MyProject.Forms.Form1.Visible
+                  MyProject.Forms.Form1.Close()
+              End Sub)
+        Dim failed As Form6 = MyProject.Forms.Form6
+        Call New MyApplication().Run(New String() {})
+        Assert.True(opened)
+        Assert.Contains(">The remote server returned an error: (404) Not Found." & vbNewLine, failed.Label1.Text)
+        Assert.DoesNotContain("Downloaded.", failed.Label1.Text)
     End Sub
 
     <Fact>
@@ -194,6 +209,7 @@ Public Class JobTests
         Dim reopened, cleared As Boolean
         Steps(Sub()
                   Form4.fsfc = True
+                  Serve(Nothing)
                   MyProject.Forms.Form1.Close()
               End Sub, Sub()
                            reopened = MyProject.Forms.Form1.Visible AndAlso Not prompt.IsDisposed
@@ -207,6 +223,7 @@ Public Class JobTests
             Application.DoEvents()
         End While
         Assert.True(reopened)
+        Assert.Contains(">The remote server returned an error: (404) Not Found." & vbNewLine, prompt.Label1.Text)
         Assert.True(cleared)
         Assert.True(prompt.IsDisposed)
     End Sub
