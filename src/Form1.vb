@@ -207,15 +207,20 @@ Public Class Form1
     ''' </summary>
     Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button9.Click
         If TextBox3.Text = "" Then
-        ElseIf TextBox3.Text = "files" & vbNewLine Then
+        ElseIf TextBox3.Text = "files" Then
             Process.Start(My.Application.Info.DirectoryPath)
         End If
         If TextBox3.Text.Length > 10 Then
             If TextBox3.Text.Substring(0, 10) = "Open File " Then
-                Dim reader As IO.StreamReader
-                reader = New IO.StreamReader(Microsoft.VisualBasic.FileIO.SpecialDirectories.ProgramFiles & "\Math Help with fast facts\" & TextBox3.Text.Substring(10))
-                Form9.TextBox1.Text = reader.ReadToEnd
-                Form9.ShowDialog()
+                Try
+                    Dim reader As IO.StreamReader
+                    reader = New IO.StreamReader(Microsoft.VisualBasic.FileIO.SpecialDirectories.ProgramFiles & "\Math Help with fast facts\" & TextBox3.Text.Substring(10))
+                    Form9.TextBox1.Text = reader.ReadToEnd
+                    reader.Dispose()
+                    Form9.ShowDialog()
+                Catch ex As Exception
+                    MsgBox(ex.Message)
+                End Try
 
             End If
         End If
@@ -243,11 +248,15 @@ Public Class Form1
                     ' "a.txt". This assignment raises TextChanged again, but that text has no line
                     ' break and is ignored.
                     TextBox3.Text = TextBox3.Text.Substring(0, TextBox3.Text.Length - 2)
-                    Dim reader As IO.StreamReader
-                    reader = New IO.StreamReader(Microsoft.VisualBasic.FileIO.SpecialDirectories.ProgramFiles & "\Math Help with fast facts\" & TextBox3.Text.Substring(10))
-                    Form9.TextBox1.Text = reader.ReadToEnd
-                    reader.Dispose()
-                    Form9.ShowDialog()
+                    Try
+                        Dim reader As IO.StreamReader
+                        reader = New IO.StreamReader(Microsoft.VisualBasic.FileIO.SpecialDirectories.ProgramFiles & "\Math Help with fast facts\" & TextBox3.Text.Substring(10))
+                        Form9.TextBox1.Text = reader.ReadToEnd
+                        reader.Dispose()
+                        Form9.ShowDialog()
+                    Catch ex As Exception
+                        MsgBox(ex.Message)
+                    End Try
                 End If
 
             End If

@@ -184,6 +184,13 @@ Public Class JobTests
             Assert.Equal("10 + 5", opened)
             Assert.Equal("4 * 3", IO.File.ReadAllText(file))
             Assert.Equal("", main.TextBox3.Text)
+
+            ' A name that is not there is told in a message box.
+            Dim told As Boolean
+            Steps(Sub() told = CloseMessageBox())
+            main.TextBox3.Text = "Open File mhwff-missing.txt" & vbNewLine
+            Assert.True(told)
+            Assert.Equal("", main.TextBox3.Text)
         Finally
             IO.File.Delete(file)
             If madeFolder Then IO.Directory.Delete(folder)
