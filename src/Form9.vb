@@ -5,6 +5,10 @@ Public Class Form9
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        My.Computer.FileSystem.WriteAllText(FileIO.SpecialDirectories.ProgramFiles & "\Math Help with fast facts\" & Form1.TextBox3.Text.Substring(10), TextBox1.Text, False)
+        Try
+            My.Computer.FileSystem.WriteAllText(FileIO.SpecialDirectories.ProgramFiles & "\Math Help with fast facts\" & Form1.TextBox3.Text.Substring(10), TextBox1.Text, False)
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
     End Sub
 End Class
