@@ -107,7 +107,7 @@ Public Class Form1
     End Sub
     Private Sub Form1_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
 
-        If Form4.fsfc = True Then
+        If Form4.restartOnClose = True Then
 
             Form8.ShowDialog()
         Else
@@ -126,7 +126,7 @@ Public Class Form1
         Form7.ShowDialog()
     End Sub
     Private Sub Textbox2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Textbox2.Click
-        Form4.fsfc = False
+        Form4.restartOnClose = False
     End Sub
 
     Private Sub Form1_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged

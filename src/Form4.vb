@@ -3,7 +3,7 @@ Public Class Form4
     ''' Set when a test starts. Form1 reads it when it closes, to restart instead of ending, and
     ''' clears it when the time box is clicked.
     ''' </summary>
-    Public Shared fsfc As Boolean
+    Public Shared restartOnClose As Boolean
     Dim facts As New List(Of String)
     Dim factIndex As Integer
     Dim correct As Integer
@@ -12,7 +12,7 @@ Public Class Form4
     Dim secondsTaken As Integer
 
     Private Sub Form4_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        fsfc = True
+        restartOnClose = True
         For Each fact As String In Form1.TextBox1.Lines
             If fact.Trim <> "" Then facts.Add(fact.Trim)
         Next

@@ -9,7 +9,7 @@ Public Class JobTests
             f.Dispose()
         Next
         MyProject.Forms.Form6.Dispose()
-        Form4.fsfc = False
+        Form4.restartOnClose = False
         Form1.tut = False
     End Sub
 
@@ -97,7 +97,7 @@ Public Class JobTests
                            shown.Close()
                        End Sub)
         main.Button1.PerformClick()
-        Assert.True(Form4.fsfc)
+        Assert.True(Form4.restartOnClose)
         main.Button5.PerformClick()
         Assert.Equal({"10 + 5 =", "3", "1", "4"}, results.Take(4))
         Assert.StartsWith("0 min ", results(4))
@@ -215,13 +215,13 @@ Public Class JobTests
         Dim prompt As Form6 = MyProject.Forms.Form6
         Dim reopened, cleared As Boolean
         Steps(Sub()
-                  Form4.fsfc = True
+                  Form4.restartOnClose = True
                   Serve(Nothing)
                   MyProject.Forms.Form1.Close()
               End Sub, Sub()
                            reopened = MyProject.Forms.Form1.Visible AndAlso Not prompt.IsDisposed
                            Click(MyProject.Forms.Form1.Textbox2.Controls(1))
-                           cleared = Not Form4.fsfc
+                           cleared = Not Form4.restartOnClose
                            MyProject.Forms.Form1.Close()
                        End Sub)
         prompt.Show()
