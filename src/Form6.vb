@@ -18,7 +18,7 @@ Public Class Form6
 
     Public Function writeline(ByVal Text As String)
 
-        Label1.Text = Label1.Text & Text & Chr(13) & Chr(10) & ">"
+        Label1.Text = Label1.Text & Text & vbNewLine & ">"
 
     End Function
 
