@@ -297,7 +297,7 @@ Public Class Form1
                     End If
                 End If
             Catch ex As Exception
-                If ex.Message = "StartIndex cannot be less than zero. Parameter(Name) : startIndex()" Then
+                If ex.Message = "StartIndex cannot be less than zero." & vbNewLine & "Parameter name: startIndex" Then
                     Exit While
                 End If
             End Try
